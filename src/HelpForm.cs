@@ -23,17 +23,6 @@ namespace Tarot
             Tarot.isHelpFormLoad = false;
         }
 
-        private System.ComponentModel.IContainer components = null;
-
-        protected override void Dispose(bool disposing)
-        {
-            if (disposing && (components != null))
-            {
-                components.Dispose();
-            }
-            base.Dispose(disposing);
-        }
-
         private void InitializeComponent()
         {
             this.helpText = new System.Windows.Forms.Label();

@@ -44,17 +44,6 @@ namespace Tarot
             this.Close();
         }
 
-        private System.ComponentModel.IContainer components = null;
-
-        protected override void Dispose(bool disposing)
-        {
-            if (disposing && (components != null))
-            {
-                components.Dispose();
-            }
-            base.Dispose(disposing);
-        }
-
         private void InitializeComponent()
         {
             this.cardList = new System.Windows.Forms.ListBox();
