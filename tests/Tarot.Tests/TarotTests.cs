@@ -189,11 +189,12 @@ namespace Tarot.Tests
         [Fact]
         public void CheckClosesTheWindowOnAReservedOrRepeatedCard()
         {
-            foreach (var cheat in new[] { "012", PassingSpread()[0] })
+            var spread = PassingSpread();
+            foreach (var cheat in new[] { "012", spread[0] })
             {
                 var window = new Tarot();
                 window.Show();
-                PassingSpread().CopyTo(Tarot.SelectedCards, 0);
+                spread.CopyTo(Tarot.SelectedCards, 0);
                 Tarot.SelectedCards[1] = cheat;
                 Assert.Equal(new[] { "塔罗牌对你非常生气: 开挂是对塔罗牌的亵渎。" }, WithDialogs(() => Menu(window, "Check").PerformClick()));
                 Assert.True(window.IsDisposed);
