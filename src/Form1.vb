@@ -19,23 +19,23 @@ Public Class Form1
         'alors que les images des cartes sont numérotés dans l'intervalle [1, 22]
         Randomize()
         'Dès qu'on tombe sur un bon set pour les 3 variables, on sort de la boucle puis on affiche.
-        Dim variable1 As Integer
-        ' Like variable1, these are reset to 0 on every call, which is what forces the loop below
+        Dim cartePassé As Integer
+        ' Like cartePassé, these are reset to 0 on every call, which is what forces the loop below
         ' to draw. Giving them distinct starting values would skip the draw entirely.
-        Dim variable2 As Integer
-        Dim variable3 As Integer
+        Dim cartePrésent As Integer
+        Dim carteFutur As Integer
         ' The test sits at the top of the loop, so it is checked before any draw. All three
         ' variables start at 0, so the test fails on entry and the body always runs at least once.
         ' Any repeat among the three redraws all three, not just the clashing one. One pass gives
         ' three different cards with probability 22 × 21 × 20 / 22³ = 9240 / 10648, about 87%, so
         ' a second pass is needed about one time in eight.
-        Do Until (variable1 <> variable2) And (variable1 <> variable3) And (variable2 <> variable3)
+        Do Until (cartePassé <> cartePrésent) And (cartePassé <> carteFutur) And (cartePrésent <> carteFutur)
             ' Rnd is in [0, 1), so 22 * Rnd() is in [0, 22), and adding 1 before Int gives 1 to 22
             ' inclusive. For example Rnd = 0.999 gives Int(22.978) = 22, and Rnd = 0 gives 1. Each
             ' value has the same 1/22 chance.
-            variable1 = Int(22 * Rnd() + 1)
-            variable2 = Int(22 * Rnd() + 1)
-            variable3 = Int(22 * Rnd() + 1)
+            cartePassé = Int(22 * Rnd() + 1)
+            cartePrésent = Int(22 * Rnd() + 1)
+            carteFutur = Int(22 * Rnd() + 1)
         Loop
 
 
@@ -46,7 +46,7 @@ Public Class Form1
         ' Case n shows resource _(n-1), so Case 1 is _0 and Case 22 is _21; the case number and
         ' the resource name are always one apart. There is no Case Else, so only the loop's 1 to
         ' 22 range ensures that the picture and the text are set on every draw.
-        Select Case variable1
+        Select Case cartePassé
             Case 1
                 Passé.Image = My.Resources._0
                 TextBox1.Text = "Tu as osé sortir de ta routine et prendre un chemin que tu ne connaissais pas. Même si tu ne savais pas exactement où cela te mènerait, cette expérience t’a appris à faire confiance à ton élan."
@@ -115,10 +115,10 @@ Public Class Form1
                 TextBox1.Text = "Tu as achevé une étape importante et les efforts que tu as fournis t’ont permis d’aller plus loin. Cette réussite marque la fin d’un cycle et montre tout le chemin que tu as parcouru."
 
         End Select
-        ' Same number-to-image table as above, with present-tense texts. Because variable2 differs
-        ' from variable1, the present card is never the same as the past one. The texts for a
+        ' Same number-to-image table as above, with present-tense texts. Because cartePrésent differs
+        ' from cartePassé, the present card is never the same as the past one. The texts for a
         ' given card differ between the three blocks, so changing a card means editing all three.
-        Select Case variable2
+        Select Case cartePrésent
             Case 1
                 Présent.Image = My.Resources._0
                 TextBox2.Text = "Une nouvelle aventure pourrait se présenter à toi. Garde l’esprit ouvert et accueille les possibilités, tout en prenant le temps de réfléchir avant de faire un grand saut."
@@ -187,9 +187,9 @@ Public Class Form1
                 TextBox2.Text = "Tu approches d’un accomplissement ou tu peux déjà constater les résultats d’un long travail. Prends le temps de reconnaître tes progrès avant de choisir le prochain objectif."
 
         End Select
-        ' Third copy of the table, for the future. variable3 differs from both others, so the
+        ' Third copy of the table, for the future. carteFutur differs from both others, so the
         ' three pictures are always three different cards.
-        Select Case variable3
+        Select Case carteFutur
             Case 1
                 Futur.Image = My.Resources._0
                 TextBox3.Text = "Un nouveau départ t’attend, avec l’occasion d’explorer une direction différente. Tu n’auras pas besoin de tout prévoir : avance avec curiosité et apprends en chemin."
