@@ -338,9 +338,9 @@ namespace Tarot
         {
             if (!isHelpFormLoad)
             {
-                var viewForm1 = new HelpForm();
-                viewForm1.Show();
-                viewForm1.Focus();
+                var helpForm = new HelpForm();
+                helpForm.Show();
+                helpForm.Focus();
             }
         }
 
