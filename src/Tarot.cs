@@ -72,7 +72,7 @@ namespace Tarot
             ViewForm.cardNum = 1;
             // The old code is captured before the dialog runs, because the dialog may replace
             // SelectedCards[0].
-            string tmp = SelectedCards[0];
+            string oldCard = SelectedCards[0];
             using (var viewForm1 = new ViewForm())
             {
                 viewForm1.ShowDialog();
@@ -86,14 +86,14 @@ namespace Tarot
             }
             // The old card is released before the new one is marked. If the same card was picked
             // again, it ends up true. The reverse order would leave it false.
-            isCardSelected[tmp] = false;
+            isCardSelected[oldCard] = false;
             isCardSelected[SelectedCards[0]] = true;
         }
 
         private void card02_Click(object sender, EventArgs e)
         {
             ViewForm.cardNum = 2;
-            string tmp = SelectedCards[1];
+            string oldCard = SelectedCards[1];
             using (var viewForm1 = new ViewForm())
             {
                 viewForm1.ShowDialog();
@@ -102,14 +102,14 @@ namespace Tarot
             {
                 card02.Image = (System.Drawing.Image)(Properties.Resources.ResourceManager.GetObject("_" + SelectedCards[1]));
             }
-            isCardSelected[tmp] = false;
+            isCardSelected[oldCard] = false;
             isCardSelected[SelectedCards[1]] = true;
         }
 
         private void card03_Click(object sender, EventArgs e)
         {
             ViewForm.cardNum = 3;
-            string tmp = SelectedCards[2];
+            string oldCard = SelectedCards[2];
             using (var viewForm1 = new ViewForm())
             {
                 viewForm1.ShowDialog();
@@ -118,14 +118,14 @@ namespace Tarot
             {
                 card03.Image = (System.Drawing.Image)(Properties.Resources.ResourceManager.GetObject("_" + SelectedCards[2]));
             }
-            isCardSelected[tmp] = false;
+            isCardSelected[oldCard] = false;
             isCardSelected[SelectedCards[2]] = true;
         }
 
         private void card04_Click(object sender, EventArgs e)
         {
             ViewForm.cardNum = 4;
-            string tmp = SelectedCards[3];
+            string oldCard = SelectedCards[3];
             using (var viewForm1 = new ViewForm())
             {
                 viewForm1.ShowDialog();
@@ -134,14 +134,14 @@ namespace Tarot
             {
                 card04.Image = (System.Drawing.Image)(Properties.Resources.ResourceManager.GetObject("_" + SelectedCards[3]));
             }
-            isCardSelected[tmp] = false;
+            isCardSelected[oldCard] = false;
             isCardSelected[SelectedCards[3]] = true;
         }
 
         private void card05_Click(object sender, EventArgs e)
         {
             ViewForm.cardNum = 5;
-            string tmp = SelectedCards[4];
+            string oldCard = SelectedCards[4];
             using (var viewForm1 = new ViewForm())
             {
                 viewForm1.ShowDialog();
@@ -150,14 +150,14 @@ namespace Tarot
             {
                 card05.Image = (System.Drawing.Image)(Properties.Resources.ResourceManager.GetObject("_" + SelectedCards[4]));
             }
-            isCardSelected[tmp] = false;
+            isCardSelected[oldCard] = false;
             isCardSelected[SelectedCards[4]] = true;
         }
 
         private void card06_Click(object sender, EventArgs e)
         {
             ViewForm.cardNum = 6;
-            string tmp = SelectedCards[5];
+            string oldCard = SelectedCards[5];
             using (var viewForm1 = new ViewForm())
             {
                 viewForm1.ShowDialog();
@@ -166,14 +166,14 @@ namespace Tarot
             {
                 card06.Image = (System.Drawing.Image)(Properties.Resources.ResourceManager.GetObject("_" + SelectedCards[5]));
             }
-            isCardSelected[tmp] = false;
+            isCardSelected[oldCard] = false;
             isCardSelected[SelectedCards[5]] = true;
         }
 
         private void card07_Click(object sender, EventArgs e)
         {
             ViewForm.cardNum = 7;
-            string tmp = SelectedCards[6];
+            string oldCard = SelectedCards[6];
             using (var viewForm1 = new ViewForm())
             {
                 viewForm1.ShowDialog();
@@ -182,13 +182,13 @@ namespace Tarot
             {
                 card07.Image = (System.Drawing.Image)(Properties.Resources.ResourceManager.GetObject("_" + SelectedCards[6]));
             }
-            isCardSelected[tmp] = false;
+            isCardSelected[oldCard] = false;
             isCardSelected[SelectedCards[6]] = true;
         }
 
         private void card08_Click(object sender, EventArgs e)
         {
-            string tmp = SelectedCards[7];
+            string oldCard = SelectedCards[7];
             ViewForm.cardNum = 8;
             using (var viewForm1 = new ViewForm())
             {
@@ -198,13 +198,13 @@ namespace Tarot
             {
                 card08.Image = (System.Drawing.Image)(Properties.Resources.ResourceManager.GetObject("_" + SelectedCards[7]));
             }
-            isCardSelected[tmp] = false;
+            isCardSelected[oldCard] = false;
             isCardSelected[SelectedCards[7]] = true;
         }
 
         private void card09_Click(object sender, EventArgs e)
         {
-            string tmp = SelectedCards[8];
+            string oldCard = SelectedCards[8];
             ViewForm.cardNum = 9;
             using (var viewForm1 = new ViewForm())
             {
@@ -214,13 +214,13 @@ namespace Tarot
             {
                 card09.Image = (System.Drawing.Image)(Properties.Resources.ResourceManager.GetObject("_" + SelectedCards[8]));
             }
-            isCardSelected[tmp] = false;
+            isCardSelected[oldCard] = false;
             isCardSelected[SelectedCards[8]] = true;
         }
 
         private void card10_Click(object sender, EventArgs e)
         {
-            string tmp = SelectedCards[9];
+            string oldCard = SelectedCards[9];
             ViewForm.cardNum = 10;
             using (var viewForm1 = new ViewForm())
             {
@@ -230,13 +230,13 @@ namespace Tarot
             {
                 card10.Image = (System.Drawing.Image)(Properties.Resources.ResourceManager.GetObject("_" + SelectedCards[9]));
             }
-            isCardSelected[tmp] = false;
+            isCardSelected[oldCard] = false;
             isCardSelected[SelectedCards[9]] = true;
         }
 
         private void card11_Click(object sender, EventArgs e)
         {
-            string tmp = SelectedCards[10];
+            string oldCard = SelectedCards[10];
             ViewForm.cardNum = 11;
             using (var viewForm1 = new ViewForm())
             {
@@ -246,13 +246,13 @@ namespace Tarot
             {
                 card11.Image = (System.Drawing.Image)(Properties.Resources.ResourceManager.GetObject("_" + SelectedCards[10]));
             }
-            isCardSelected[tmp] = false;
+            isCardSelected[oldCard] = false;
             isCardSelected[SelectedCards[10]] = true;
         }
 
         private void card12_Click(object sender, EventArgs e)
         {
-            string tmp = SelectedCards[11];
+            string oldCard = SelectedCards[11];
             ViewForm.cardNum = 12;
             using (var viewForm1 = new ViewForm())
             {
@@ -262,13 +262,13 @@ namespace Tarot
             {
                 card12.Image = (System.Drawing.Image)(Properties.Resources.ResourceManager.GetObject("_" + SelectedCards[11]));
             }
-            isCardSelected[tmp] = false;
+            isCardSelected[oldCard] = false;
             isCardSelected[SelectedCards[11]] = true;
         }
 
         private void card13_Click(object sender, EventArgs e)
         {
-            string tmp = SelectedCards[12];
+            string oldCard = SelectedCards[12];
             ViewForm.cardNum = 13;
             using (var viewForm1 = new ViewForm())
             {
@@ -278,13 +278,13 @@ namespace Tarot
             {
                 card13.Image = (System.Drawing.Image)(Properties.Resources.ResourceManager.GetObject("_" + SelectedCards[12]));
             }
-            isCardSelected[tmp] = false;
+            isCardSelected[oldCard] = false;
             isCardSelected[SelectedCards[12]] = true;
         }
 
         private void card14_Click(object sender, EventArgs e)
         {
-            string tmp = SelectedCards[13];
+            string oldCard = SelectedCards[13];
             ViewForm.cardNum = 14;
             using (var viewForm1 = new ViewForm())
             {
@@ -294,13 +294,13 @@ namespace Tarot
             {
                 card14.Image = (System.Drawing.Image)(Properties.Resources.ResourceManager.GetObject("_" + SelectedCards[13]));
             }
-            isCardSelected[tmp] = false;
+            isCardSelected[oldCard] = false;
             isCardSelected[SelectedCards[13]] = true;
         }
 
         private void dora01_Click(object sender, EventArgs e)
         {
-            string tmp = SelectedCards[14];
+            string oldCard = SelectedCards[14];
             // dora01 and dora02 are slots 15 and 16, which are indexes 14 and 15 in SelectedCards.
             ViewForm.cardNum = 15;
             using (var viewForm1 = new ViewForm())
@@ -311,13 +311,13 @@ namespace Tarot
             {
                 dora01.Image = (System.Drawing.Image)(Properties.Resources.ResourceManager.GetObject("_" + SelectedCards[14]));
             }
-            isCardSelected[tmp] = false;
+            isCardSelected[oldCard] = false;
             isCardSelected[SelectedCards[14]] = true;
         }
 
         private void dora02_Click(object sender, EventArgs e)
         {
-            string tmp = SelectedCards[15];
+            string oldCard = SelectedCards[15];
             ViewForm.cardNum = 16;
             using (var viewForm1 = new ViewForm())
             {
@@ -327,7 +327,7 @@ namespace Tarot
             {
                 dora02.Image = (System.Drawing.Image)(Properties.Resources.ResourceManager.GetObject("_" + SelectedCards[15]));
             }
-            isCardSelected[tmp] = false;
+            isCardSelected[oldCard] = false;
             isCardSelected[SelectedCards[15]] = true;
         }
 
@@ -472,12 +472,12 @@ namespace Tarot
             Dictionary<string, string> keytoRes = new Dictionary<string, string>();
             // Keys and Res are paired by position. Reordering the initializer of isCardSelected
             // changes which triple each card code maps to.
-            var temp = isCardSelected.Keys.ToArray();
+            var cardCodes = isCardSelected.Keys.ToArray();
             // The loop stops one short of the key count, so the final key in enumeration order
             // gets no triple.
-            for (int i = 0;i< temp.Length-1;i++)
+            for (int i = 0;i< cardCodes.Length-1;i++)
             {
-                keytoRes.Add(temp[i], Res[i]);
+                keytoRes.Add(cardCodes[i], Res[i]);
             }
             string[] Card = new string[16];
             for (int i = 0; i < Card.Length;i++)
@@ -493,9 +493,9 @@ namespace Tarot
             {
                 // The spread is sorted first, so the hash depends only on which cards were used,
                 // not on their slots.
-                var temp2 = SelectedCards.OrderBy(card => card);
-                //md5 encode temp2
-                string editedTemp = String.Join("", temp2.ToArray());
+                var sortedCards = SelectedCards.OrderBy(card => card);
+                //md5 encode sortedCards
+                string editedTemp = String.Join("", sortedCards.ToArray());
                 using (MD5 md5Hash = MD5.Create())
                 {
                     byte[] dataMd5Hash = md5Hash.ComputeHash(Encoding.UTF8.GetBytes(editedTemp));
