@@ -358,7 +358,7 @@ namespace Tarot
         {
             // Only the sixteen slot strings are cleared. The array object itself is kept, because
             // other code refers to it through the static field.
-            for (int i = 0; i < 16; i++)
+            for (int i = 0; i < SelectedCards.Length; i++)
             {
                 SelectedCards[i] = "";
             }
@@ -429,7 +429,7 @@ namespace Tarot
         {
             // The first problem found ends the check. A slot before an empty one can still trigger
             // the close.
-            for (int i = 0; i < 16; i++)
+            for (int i = 0; i < SelectedCards.Length; i++)
             {
                 if (SelectedCards[i] == "")
                 {
@@ -479,7 +479,7 @@ namespace Tarot
             {
                 keytoRes.Add(cardCodes[i], Res[i]);
             }
-            string[] Card = new string[16];
+            string[] Card = new string[SelectedCards.Length];
             for (int i = 0; i < Card.Length;i++)
             {
                 // Empty slots were already rejected above, so every lookup here uses a card code
